@@ -52,8 +52,15 @@ Partial Friend Class Form1
 
 
         cashdrawer_status.Text = ""
-        ' This runs once, before Detect's first port read, and its result is not checked.
+        ' This runs once, before Detect's first port read. If the driver fails to start (0), the
+        ' port is not used: no state is shown, the button is off and the timer is stopped.
         tmp = OnXportIO()
+        If tmp = 0 Then
+            cashdrawer_status.Text = "No driver"
+            Command1.Enabled = False
+            Timer1.Enabled = False
+            Exit Sub
+        End If
         Detect()
     End Sub
 

@@ -2,12 +2,18 @@
    Each port's byte is kept in hex in a file of the current directory named after the
    address ("port48C" for &H48C); a missing file reads as 0. Writing a byte with bit 0x04
    kicks the drawer open, which sets bit 0x40 in that port's byte. A person closes the
-   drawer by writing a byte without 0x40 into the file, e.g. `echo 07 > port48C`. */
+   drawer by writing a byte without 0x40 into the file, e.g. `echo 07 > port48C`.
+   With XPORTIO_DOWN set in the environment, the driver fails to start: OnXportIO returns 0,
+   and reads and writes then do nothing and return 0, as they do before OnXportIO. */
 #include <stdio.h>
+#include <stdlib.h>
+
+static short started;
 
 short OnXportIO(void)
 {
-    return 1;
+    started = getenv("XPORTIO_DOWN") ? 0 : 1;
+    return started;
 }
 
 short read_io_byte(int address, short *data)
@@ -16,6 +22,8 @@ short read_io_byte(int address, short *data)
     unsigned int value = 0;
     FILE *file;
 
+    if (!started)
+        return 0;
     snprintf(name, sizeof name, "port%X", address);
     file = fopen(name, "r");
     if (file) {
@@ -33,6 +41,8 @@ short write_io_byte(int address, short data)
     short value;
     FILE *file;
 
+    if (!started)
+        return 0;
     if (!(data & 0x04))
         return 1;
     read_io_byte(address, &value);

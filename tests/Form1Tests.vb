@@ -23,6 +23,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub StartWithFailedDriverShowsNoStateAndNoButton()
+        File.WriteAllText(portFile, "40")
+        Environment.SetEnvironmentVariable("XPORTIO_DOWN", "1")
+        Try
+            Using form As New Form1()
+                form.Show()
+                Assert.Equal("No driver", StatusAfterTicks(form, "Closed"))
+                Assert.False(form.Command1.Enabled)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("XPORTIO_DOWN", Nothing)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OpenButtonOpensDrawerShownOnNextTick()
         File.WriteAllText(portFile, "00")
         Using form As New Form1()
