@@ -22,10 +22,9 @@ Partial Friend Class Form1
 
     Private Function Detect()
         Dim data As Short
-        Dim tmp As Short
         Dim status As String
 
-        tmp = read_io_byte(&H48C, data)
+        read_io_byte(&H48C, data)
         ' Only bit &H40 is kept, so data is either &H40 or 0 and exactly one branch sets status.
         ' For example, a read of &H47 becomes &H40, which shows as Opened.
         data = data And &H40
@@ -44,8 +43,6 @@ Partial Friend Class Form1
 
     Private Sub Form_Initialize_Renamed()
 
-        Dim tmp As Object
-
         InitCommonControls()
 
         ChDir(My.Application.Info.DirectoryPath)
@@ -54,8 +51,7 @@ Partial Friend Class Form1
         cashdrawer_status.Text = ""
         ' This runs once, before Detect's first port read. If the driver fails to start (0), the
         ' port is not used: no state is shown, the button is off and the timer is stopped.
-        tmp = OnXportIO()
-        If tmp = 0 Then
+        If OnXportIO() = 0 Then
             cashdrawer_status.Text = "No driver"
             Command1.Enabled = False
             Timer1.Enabled = False
@@ -65,10 +61,8 @@ Partial Friend Class Form1
     End Sub
 
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
-        Dim tmp As Short
-
         ' The status label is not updated here; the next timer tick shows the change.
-        tmp = write_io_byte(&H48C, &H4)
+        write_io_byte(&H48C, &H4)
     End Sub
 
 
