@@ -20,7 +20,7 @@ Partial Friend Class Form1
         Form_Initialize_Renamed()
     End Sub
 
-    Private Function Detect()
+    Private Sub Detect()
         Dim data As Short
         Dim status As String
 
@@ -39,7 +39,7 @@ Partial Friend Class Form1
         End If
 
         cashdrawer_status.Text = status
-    End Function
+    End Sub
 
     Private Sub Form_Initialize_Renamed()
 
