@@ -17,7 +17,7 @@ Partial Friend Class Form1
         MyBase.New()
         'This call is required by the Windows Form Designer.
         InitializeComponent()
-        Form_Initialize_Renamed()
+        Form_Initialize()
     End Sub
 
     Private Sub Detect()
@@ -41,7 +41,7 @@ Partial Friend Class Form1
         cashdrawer_status.Text = status
     End Sub
 
-    Private Sub Form_Initialize_Renamed()
+    Private Sub Form_Initialize()
 
         InitCommonControls()
 
